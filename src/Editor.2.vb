@@ -19,6 +19,13 @@ Partial Public Class Editor
    End Sub
 
 
+   Private Sub UndoToolStripMenuItem_Click(ByVal sender As Object, _
+                                           ByVal e As EventArgs) _
+   Handles UndoToolStripMenuItem.Click
+
+      selectedRTB.Undo()
+   End Sub
+
    Private Sub UndoToolStripButton_Click(ByVal sender As Object, _
                                          ByVal e As EventArgs) _
    Handles UndoToolStripButton.Click
@@ -37,6 +44,137 @@ Partial Public Class Editor
    Private Sub InsertHyperlink_Click(ByVal sender As Object, _
                                      ByVal e As EventArgs)
 
+   End Sub
+
+   ''' <summary>
+   ''' Main sets this False before showing the editor with the files it opens; otherwise Load
+   ''' starts with one new document.
+   ''' </summary>
+   Public NewStart As Boolean = True
+
+   Private Sub Editor_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+      ' The saved input language is checked; anything but English means Tamil.
+      EnglishToolStripMenuItem.Checked = My.Settings.LanguageInput = "English"
+      TamilToolStripMenuItem.Checked = Not EnglishToolStripMenuItem.Checked
+      For Each family As FontFamily In FontFamily.Families
+         fontSelectionCBX.Items.Add(family.Name)
+      Next
+      If NewStart Then
+         NewToolStripMenuItem_Click(sender, e)
+      End If
+   End Sub
+
+   ''' <summary>
+   ''' Keeps the selected box, its changed flag, the status bar and the empty state current.
+   ''' </summary>
+   Private Sub background_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles background.Tick
+      docTabs.Visible = docTabs.TabPages.Count > 0
+      lblNothing.Visible = Not docTabs.Visible
+      If docTabs.SelectedTab Is Nothing Then Exit Sub
+
+      selectedRTB = docTabs.SelectedTab.Controls(0)
+      ' Editing sets Modified; saving sets the Tag back to "Unchanged".
+      If selectedRTB.Modified Then
+         selectedRTB.Modified = False
+         selectedRTB.Tag = "Changed"
+      End If
+      Dim line As Integer = selectedRTB.GetLineFromCharIndex(selectedRTB.SelectionStart)
+      PositionLineLabel.Text = "Line: " & line + 1
+      PositionColumnLabel.Text = "Col: " & selectedRTB.SelectionStart - selectedRTB.GetFirstCharIndexFromLine(line) + 1
+      TotalChars.Text = "Chars: " & selectedRTB.TextLength
+      TotalLines.Text = "Lines: " & selectedRTB.GetLineFromCharIndex(selectedRTB.TextLength) + 1
+   End Sub
+
+   ''' <summary>
+   ''' Keeps the style and alignment checks showing the selection's format.
+   ''' </summary>
+   Private Sub inputBG_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles inputBG.Tick
+      If selectedRTB Is Nothing OrElse selectedRTB.SelectionFont Is Nothing Then Exit Sub
+
+      BoldToolStripMenuItem.Checked = selectedRTB.SelectionFont.Bold
+      BoldToolStripButton.Checked = selectedRTB.SelectionFont.Bold
+      ItalicToolStripMenuItem.Checked = selectedRTB.SelectionFont.Italic
+      ItalicToolStripButton.Checked = selectedRTB.SelectionFont.Italic
+      UnderlineToolStripMenuItem.Checked = selectedRTB.SelectionFont.Underline
+      UnderlineToolStripButton.Checked = selectedRTB.SelectionFont.Underline
+      StrikeoutToolStripMenuItem.Checked = selectedRTB.SelectionFont.Strikeout
+      StrikeOutToolStripButton.Checked = selectedRTB.SelectionFont.Strikeout
+      LeftToolStripMenuItem.Checked = selectedRTB.SelectionAlignment = HorizontalAlignment.Left
+      LeftToolStripButton.Checked = LeftToolStripMenuItem.Checked
+      CenterToolStripMenuItem.Checked = selectedRTB.SelectionAlignment = HorizontalAlignment.Center
+      CenterToolStripButton.Checked = CenterToolStripMenuItem.Checked
+      RightToolStripMenuItem.Checked = selectedRTB.SelectionAlignment = HorizontalAlignment.Right
+      RightToolStripButton.Checked = RightToolStripMenuItem.Checked
+   End Sub
+
+   ''' <summary>
+   ''' Toggles one style on the selection, keeping its family, size and other styles.
+   ''' </summary>
+   Private Sub ToggleStyle(ByVal style As FontStyle)
+      If selectedRTB.SelectionFont IsNot Nothing Then
+         selectedRTB.SelectionFont = New Font(selectedRTB.SelectionFont, selectedRTB.SelectionFont.Style Xor style)
+      End If
+   End Sub
+
+   Private Sub BoldToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
+   Handles BoldToolStripMenuItem.Click, BoldToolStripButton.Click
+      ToggleStyle(FontStyle.Bold)
+   End Sub
+
+   Private Sub ItalicToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
+   Handles ItalicToolStripMenuItem.Click, ItalicToolStripButton.Click
+      ToggleStyle(FontStyle.Italic)
+   End Sub
+
+   Private Sub UnderlineToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
+   Handles UnderlineToolStripMenuItem.Click, UnderlineToolStripButton.Click
+      ToggleStyle(FontStyle.Underline)
+   End Sub
+
+   Private Sub StrikeoutToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
+   Handles StrikeoutToolStripMenuItem.Click, StrikeOutToolStripButton.Click
+      ToggleStyle(FontStyle.Strikeout)
+   End Sub
+
+   Private Sub LeftToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
+   Handles LeftToolStripMenuItem.Click, LeftToolStripButton.Click
+      selectedRTB.SelectionAlignment = HorizontalAlignment.Left
+   End Sub
+
+   Private Sub CenterToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
+   Handles CenterToolStripMenuItem.Click, CenterToolStripButton.Click
+      selectedRTB.SelectionAlignment = HorizontalAlignment.Center
+   End Sub
+
+   Private Sub RightToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
+   Handles RightToolStripMenuItem.Click, RightToolStripButton.Click
+      selectedRTB.SelectionAlignment = HorizontalAlignment.Right
+   End Sub
+
+   Private Sub fontSelectionCBX_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) _
+   Handles fontSelectionCBX.SelectedIndexChanged
+      If selectedRTB.SelectionFont IsNot Nothing Then
+         selectedRTB.SelectionFont = New Font(fontSelectionCBX.Text, selectedRTB.SelectionFont.Size, selectedRTB.SelectionFont.Style)
+      End If
+   End Sub
+
+   Private Sub sizeSelectorCBX_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) _
+   Handles sizeSelectorCBX.SelectedIndexChanged
+      If selectedRTB.SelectionFont IsNot Nothing Then
+         selectedRTB.SelectionFont = New Font(selectedRTB.SelectionFont.FontFamily, CSng(sizeSelectorCBX.Text), selectedRTB.SelectionFont.Style)
+      End If
+   End Sub
+
+   Private Sub CustomizePreferencesToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
+   Handles CustomizePreferencesToolStripMenuItem.Click
+      Preferences.ShowDialog(Me)
+   End Sub
+
+   Private Sub ViewSelectionMarginToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) _
+   Handles ViewSelectionMarginToolStripMenuItem.Click
+      For Each tab As TabPage In docTabs.TabPages
+         CType(tab.Controls(0), ExtendedRTB).ShowSelectionMargin = ViewSelectionMarginToolStripMenuItem.Checked
+      Next
    End Sub
 
    Private Sub EnglishToolStripMenuItem_Click(ByVal sender As System.Object, _

@@ -19,49 +19,79 @@ Partial Public Class Editor
             ' prefix and strip it to get the path, so the format must stay the same everywhere.
             newTabPage.Tag = "OpenDoc:" & Filename
 
-            Dim newRichTextBox As New ExtendedRTB
-
-            newRichTextBox.Name = "OpenDoc" & docTabs.TabPages.Count + 1
-            newRichTextBox.AcceptsTab = True
-            ' The setting supplies only the font family. The size is always 11 points and the
-            ' style Regular.
-            newRichTextBox.Font = New Font(My.Settings.DefaultFont, 11, FontStyle.Regular)
-            newRichTextBox.Dock = DockStyle.Fill
-            newRichTextBox.BackColor = My.Settings.BGColor
-            newRichTextBox.ForeColor = My.Settings.FGColor
-            newRichTextBox.LanguageOption = Windows.Forms.RichTextBoxLanguageOptions.DualFont
-            newRichTextBox.Multiline = True
-            newRichTextBox.WordWrap = True
-            ' Both scroll bars always show, even with word wrap on.
-            newRichTextBox.ScrollBars = RichTextBoxScrollBars.ForcedBoth
-            newRichTextBox.ShowSelectionMargin = ViewSelectionMarginToolStripMenuItem.Checked
-            ' Keeping the selection visible while focus is on menus or dialogs shows which text a
-            ' formatting command will apply to.
-            newRichTextBox.HideSelection = False
-            ' The box Tag is the dirty flag, "Unchanged" or "Changed". Save skips writing unless
-            ' it reads "Changed", and Close asks about an untitled document only when it reads
-            ' "Changed".
-            newRichTextBox.Tag = "Unchanged"
-
-            AddHandler newRichTextBox.LinkClicked, AddressOf LinkClicked
-            AddHandler newRichTextBox.KeyDown, AddressOf RichTextBox_KeyDown
-
-            ' The file is loaded before the tab and menu entry are added. If loading throws, the
-            ' catch shows the error and no tab or Navigate item is created.
-            newRichTextBox.LoadFile(Filename)
-            newTabPage.Controls.Add(newRichTextBox)
-
-            docTabs.TabPages.Add(newTabPage)
-            docTabs.SelectedTab = newTabPage
-
-            ' The Navigate item's text is the file name only, the same as the tab caption.
-            Dim newMenuItem As New ToolStripMenuItem(newTabPage.Text)
-            AddHandler newMenuItem.Click, AddressOf TabNavigation_Click
-
-            NavigateToolStripMenuItem.DropDownItems.Add(newMenuItem)
+            AddDocument(newTabPage, Filename)
         Catch ex As Exception
             MessageBox.Show("Can't open RTF document '" & Filename & "'! due to an unexpected error." & vbNewLine & vbNewLine & "Error message: " & ex.Message, "Zaltaren™ - Editor", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Sets up a document box in the tab, loads the file into it unless Filename is Nothing, and
+    ''' adds the tab, selected, with its Navigate entry.
+    ''' </summary>
+    Private Sub AddDocument(ByVal newTabPage As TabPage, ByVal Filename As String)
+        Dim newRichTextBox As New ExtendedRTB
+
+        newRichTextBox.Name = "OpenDoc" & docTabs.TabPages.Count + 1
+        newRichTextBox.AcceptsTab = True
+        ' The setting supplies only the font family. The size is always 11 points and the
+        ' style Regular.
+        newRichTextBox.Font = New Font(My.Settings.DefaultFont, 11, FontStyle.Regular)
+        newRichTextBox.Dock = DockStyle.Fill
+        newRichTextBox.BackColor = My.Settings.BGColor
+        newRichTextBox.ForeColor = My.Settings.FGColor
+        newRichTextBox.LanguageOption = Windows.Forms.RichTextBoxLanguageOptions.DualFont
+        newRichTextBox.Multiline = True
+        newRichTextBox.WordWrap = True
+        ' Both scroll bars always show, even with word wrap on.
+        newRichTextBox.ScrollBars = RichTextBoxScrollBars.ForcedBoth
+        newRichTextBox.ShowSelectionMargin = ViewSelectionMarginToolStripMenuItem.Checked
+        ' Keeping the selection visible while focus is on menus or dialogs shows which text a
+        ' formatting command will apply to.
+        newRichTextBox.HideSelection = False
+        ' The box Tag is the dirty flag, "Unchanged" or "Changed". Save skips writing unless
+        ' it reads "Changed", and Close asks about an untitled document only when it reads
+        ' "Changed".
+        newRichTextBox.Tag = "Unchanged"
+
+        AddHandler newRichTextBox.LinkClicked, AddressOf LinkClicked
+        AddHandler newRichTextBox.KeyDown, AddressOf RichTextBox_KeyDown
+
+        ' The file is loaded before the tab and menu entry are added. If loading throws, the
+        ' catch shows the error and no tab or Navigate item is created.
+        If Filename IsNot Nothing Then newRichTextBox.LoadFile(Filename)
+        newTabPage.Controls.Add(newRichTextBox)
+
+        docTabs.TabPages.Add(newTabPage)
+        docTabs.SelectedTab = newTabPage
+
+        ' The Navigate item's text is the file name only, the same as the tab caption.
+        Dim newMenuItem As New ToolStripMenuItem(newTabPage.Text)
+        newMenuItem.Tag = newTabPage
+        AddHandler newMenuItem.Click, AddressOf TabNavigation_Click
+
+        NavigateToolStripMenuItem.DropDownItems.Add(newMenuItem)
+    End Sub
+
+    Private Sub NewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewToolStripMenuItem.Click
+        Dim newTabPage As New TabPage("Untitled " & docTabs.TabPages.Count + 1)
+        newTabPage.Name = "Tab" & docTabs.TabPages.Count + 1
+        newTabPage.Tag = "NewDoc"
+        AddDocument(newTabPage, Nothing)
+    End Sub
+
+    Private Sub TabNavigation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        docTabs.SelectedTab = sender.Tag
+    End Sub
+
+    Private Sub docTabs_ControlRemoved(ByVal sender As Object, ByVal e As ControlEventArgs) Handles docTabs.ControlRemoved
+        ' A closed document's entry leaves the Navigate menu with its tab.
+        For Each item As ToolStripItem In NavigateToolStripMenuItem.DropDownItems
+            If item.Tag Is e.Control Then
+                NavigateToolStripMenuItem.DropDownItems.Remove(item)
+                Exit For
+            End If
+        Next
     End Sub
 
     Private Sub LathaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LathaToolStripMenuItem.Click
@@ -162,6 +192,26 @@ Partial Public Class Editor
         DateTimeToolStripMenuItem.DropDownItems.Add(custom_format)
     End Sub
 
+    Private Sub Allformat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        selectedRTB.SelectedText = sender.Text
+    End Sub
+
+    Private Sub customFormat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' An empty answer or Cancel inserts nothing.
+        Dim customFormat As String = InputBox("Date/time format (for example yyyy-MM-dd HH:mm):", "Zaltaren™ - Editor")
+        If customFormat <> "" Then
+            selectedRTB.SelectedText = Format(Date.Now, customFormat)
+        End If
+    End Sub
+
+    Private Sub TamilNumeral_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem2.Click, ToolStripMenuItem3.Click, ToolStripMenuItem4.Click, ToolStripMenuItem5.Click, ToolStripMenuItem6.Click, ToolStripMenuItem7.Click, ToolStripMenuItem8.Click, ToolStripMenuItem9.Click, ToolStripMenuItem10.Click, ToolStripMenuItem11.Click, ToolStripMenuItem12.Click, ToolStripMenuItem13.Click, ToolStripMenuItem14.Click
+        selectedRTB.SelectedText = sender.Text
+    End Sub
+
+    Private Sub LinkClicked(ByVal sender As System.Object, ByVal e As LinkClickedEventArgs)
+        Process.Start(e.LinkText)
+    End Sub
+
     Private Sub CutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripMenuItem.Click
         selectedRTB.Cut()
     End Sub
@@ -180,15 +230,15 @@ Partial Public Class Editor
     End Sub
 
     Private Sub CutToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CutToolStripButton.Click
-
+        CutToolStripMenuItem_Click(sender, e)
     End Sub
 
     Private Sub CopyToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToolStripButton.Click
-
+        CopyToolStripMenuItem_Click(sender, e)
     End Sub
 
     Private Sub PasteToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteToolStripButton.Click
-
+        PasteToolStripMenuItem_Click(sender, e)
     End Sub
 
 
@@ -214,7 +264,7 @@ Partial Public Class Editor
     End Sub
 
     Private Sub PrintToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripButton.Click
-
+        PrintToolStripMenuItem_Click(sender, e)
     End Sub
 
     Private Sub SaveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem.Click
@@ -520,6 +570,17 @@ Partial Public Class Editor
         SelectFromInstalledFontsToolStripMenuItem_Click(sender, e)
     End Sub
 
+    Private Sub SelectFromInstalledFontsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectFromInstalledFontsToolStripMenuItem.Click
+        If selectedRTB.SelectionFont IsNot Nothing Then fontSelector.Font = selectedRTB.SelectionFont
+        If fontSelector.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            selectedRTB.SelectionFont = fontSelector.Font
+        End If
+    End Sub
+
+    Private Sub JustifyText()
+        selectedRTB.JustifySelection()
+    End Sub
+
     Private Sub JustifyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JustifyToolStripMenuItem.Click
         JustifyText()
     End Sub
@@ -546,7 +607,16 @@ Partial Public Class Editor
             My.Settings.Save()
             My.Settings.Reload()
 
+            ' After a preview the document keeps a preview controller, which prints nothing.
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
+        End If
+    End Sub
+
+    Private Sub PageSetupToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageSetupToolStripMenuItem.Click
+        PageSetupDialog1.PageSettings = My.Settings.Page_Settings
+        If PageSetupDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            My.Settings.Page_Settings = PageSetupDialog1.PageSettings
         End If
     End Sub
 

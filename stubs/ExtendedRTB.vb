@@ -1,0 +1,58 @@
+' Stand-in for the outside ExtendedRTB1 library, which can't be had here: a RichTextBox with the
+' members the editor calls. Mono's RichTextBox has no justified layout, so JustifySelection is a
+' plain stand-in that aligns the selected paragraphs left.
+Imports System.Drawing.Printing
+
+Namespace Global.ExtendedRTB1
+
+    Public Class ExtendedRTB
+        Inherits RichTextBox
+
+        ''' <summary>
+        ''' Writes standard RTF. Mono writes each character above U+00FF as \' plus its hex code
+        ''' with no padding, which reads back as other text; each \' escape stands for the next
+        ''' non-ASCII character of Text, so it is rewritten as \uN? with that character's code.
+        ''' </summary>
+        Public Overloads Sub SaveFile(ByVal path As String)
+            If Type.GetType("Mono.Runtime") Is Nothing Then
+                MyBase.SaveFile(path)
+                Return
+            End If
+            Dim rtf As String = Me.Rtf
+            Dim wide As New Queue(Of Char)(Me.Text.Where(Function(c) AscW(c) > &H7F))
+            Dim output As New System.Text.StringBuilder
+            Dim i As Integer = 0
+            While i < rtf.Length
+                If rtf(i) = "\"c AndAlso i + 1 < rtf.Length AndAlso rtf(i + 1) = "'"c AndAlso wide.Count > 0 Then
+                    Dim code As Integer = AscW(wide.Dequeue())
+                    output.Append("\u" & If(code > Short.MaxValue, code - &H10000, code) & "?")
+                    i += 2 + Hex(code).Length
+                Else
+                    output.Append(rtf(i))
+                    i += 1
+                End If
+            End While
+            IO.File.WriteAllText(path, output.ToString(), System.Text.Encoding.ASCII)
+        End Sub
+
+        Public Sub JustifySelection()
+            Me.SelectionAlignment = HorizontalAlignment.Left
+        End Sub
+
+        ''' <summary>
+        ''' Draws the text from charFrom inside the page's margins in the box's font and returns the
+        ''' index of the first character that did not fit (charTo when all did).
+        ''' </summary>
+        Public Function Print(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As PrintPageEventArgs) As Integer
+            Dim text As String = Me.Text.Substring(charFrom, charTo - charFrom)
+            Dim area As RectangleF = e.MarginBounds
+            Dim layout As New StringFormat(StringFormatFlags.LineLimit)
+            Dim fitted, lines As Integer
+            e.Graphics.MeasureString(text, Me.Font, area.Size, layout, fitted, lines)
+            e.Graphics.DrawString(text.Substring(0, fitted), Me.Font, Brushes.Black, area, layout)
+            Return charFrom + fitted
+        End Function
+
+    End Class
+
+End Namespace
