@@ -328,6 +328,7 @@ Partial Public Class Editor
     Private Sub SaveAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveAllToolStripMenuItem.Click
         Try
             For Each tab As TabPage In docTabs.TabPages
+                Dim tabRTB As ExtendedRTB = tab.Controls(0)
                 If tab.Tag = "NewDoc" Then
 
                     Dim saveAsDialog As New SaveFileDialog
@@ -338,17 +339,17 @@ Partial Public Class Editor
                     Dim result As DialogResult = saveAsDialog.ShowDialog
 
                     If result = Windows.Forms.DialogResult.OK Then
-                        selectedRTB.SaveFile(saveAsDialog.FileName)
-                        selectedRTB.Tag = "Unchanged"
+                        tabRTB.SaveFile(saveAsDialog.FileName)
+                        tabRTB.Tag = "Unchanged"
                         tab.Tag = "OpenDoc:" & saveAsDialog.FileName
                     End If
                 ElseIf tab.Tag.ToString.StartsWith("OpenDoc:") Then
-                    If selectedRTB.Tag = "Changed" Then
+                    If tabRTB.Tag = "Changed" Then
                         Dim Filename As String = tab.Tag
 
                         Filename = Filename.Replace("OpenDoc:", "")
-                        selectedRTB.SaveFile(Filename)
-                        selectedRTB.Tag = "Unchanged"
+                        tabRTB.SaveFile(Filename)
+                        tabRTB.Tag = "Unchanged"
                     End If
                 End If
             Next
@@ -416,11 +417,13 @@ Partial Public Class Editor
 
     Private Sub CloseAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseAllToolStripMenuItem.Click
         Try
-            For Each tab As TabPage In docTabs.TabPages
+            For Each tab As TabPage In docTabs.TabPages.Cast(Of TabPage)().ToArray()
+                ' Closing removes tabs, so the loop walks a copy of the pages.
+                Dim tabRTB As ExtendedRTB = tab.Controls(0)
 
                 'If its untitled new document
                 If tab.Tag = "NewDoc" Then
-                    If tab.Tag = "NewDoc" And selectedRTB.Tag = "Changed" Then
+                    If tab.Tag = "NewDoc" And tabRTB.Tag = "Changed" Then
                         Dim result As DialogResult
                         result = MessageBox.Show("Are you sure want to save the document '" & tab.Text & "'? Any unsaved changes will be discarded if you don't do.", "Changes detected!", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
 
@@ -433,8 +436,8 @@ Partial Public Class Editor
                             Dim saveAsDialogResult As DialogResult = saveAsDialog.ShowDialog
 
                             If saveAsDialogResult = Windows.Forms.DialogResult.OK Then
-                                selectedRTB.SaveFile(saveAsDialog.FileName)
-                                selectedRTB.Tag = "Unchanged"
+                                tabRTB.SaveFile(saveAsDialog.FileName)
+                                tabRTB.Tag = "Unchanged"
                                 tab.Tag = "OpenDoc:" & saveAsDialog.FileName
                                 docTabs.TabPages.Remove(tab)
                             Else
@@ -451,13 +454,13 @@ Partial Public Class Editor
                         docTabs.TabPages.Remove(tab)
                     End If
                 ElseIf tab.Tag.ToString.StartsWith("OpenDoc:") Then
-                    If selectedRTB.Tag = "Changed" Then
+                    If tabRTB.Tag = "Changed" Then
                         'If its an existing one and has been changed
                         Dim Filename As String = tab.Tag
 
                         Filename = Filename.Replace("OpenDoc:", "")
-                        selectedRTB.SaveFile(Filename)
-                        selectedRTB.Tag = "Unchanged"
+                        tabRTB.SaveFile(Filename)
+                        tabRTB.Tag = "Unchanged"
                         docTabs.TabPages.Remove(tab)
                     Else
                         'If its an existing one which hasn't changed

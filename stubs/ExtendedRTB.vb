@@ -1,5 +1,5 @@
 ' Stand-in for the outside ExtendedRTB1 library, which can't be had here: a RichTextBox with the
-' members the editor calls. Mono's RichTextBox has no justified layout, so JustifySelection is a
+' members the editor calls, and a SelectionFont that does not throw where Mono's does. Mono's RichTextBox has no justified layout, so JustifySelection is a
 ' plain stand-in that aligns the selected paragraphs left.
 Imports System.Drawing.Printing
 
@@ -34,6 +34,23 @@ Namespace Global.ExtendedRTB1
             End While
             IO.File.WriteAllText(path, output.ToString(), System.Text.Encoding.ASCII)
         End Sub
+
+        ''' <summary>
+        ''' Mono's SelectionFont throws NullReferenceException in some places, such as on the empty
+        ''' line that Enter makes at the end of the text; there the box's own font is given.
+        ''' </summary>
+        Public Shadows Property SelectionFont As Font
+            Get
+                Try
+                    Return MyBase.SelectionFont
+                Catch ex As NullReferenceException
+                    Return Me.Font
+                End Try
+            End Get
+            Set(ByVal value As Font)
+                MyBase.SelectionFont = value
+            End Set
+        End Property
 
         Public Sub JustifySelection()
             Me.SelectionAlignment = HorizontalAlignment.Left
