@@ -69,8 +69,13 @@ Partial Public Class Editor
    ''' </summary>
    Private Sub background_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles background.Tick
       docTabs.Visible = docTabs.TabPages.Count > 0
-      lblNothing.Visible = Not docTabs.Visible
-      If docTabs.SelectedTab Is Nothing Then Exit Sub
+      If Not docTabs.Visible Then
+         PositionLineLabel.Text = "Line:"
+         PositionColumnLabel.Text = "Col:"
+         TotalChars.Text = "Chars:"
+         TotalLines.Text = "Lines:"
+         Exit Sub
+      End If
 
       selectedRTB = docTabs.SelectedTab.Controls(0)
       ' Editing sets Modified; saving sets the Tag back to "Unchanged".

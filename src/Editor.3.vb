@@ -85,6 +85,9 @@ Partial Public Class Editor
     End Sub
 
     Private Sub docTabs_ControlRemoved(ByVal sender As Object, ByVal e As ControlEventArgs) Handles docTabs.ControlRemoved
+        ' With the last tab gone Mono's TabControl keeps its selected index and throws when it
+        ' paints, so it is hidden at once, showing "No open documents" behind it.
+        docTabs.Visible = docTabs.TabCount > 0
         ' A closed document's entry leaves the Navigate menu with its tab.
         For Each item As ToolStripItem In NavigateToolStripMenuItem.DropDownItems
             If item.Tag Is e.Control Then

@@ -13,6 +13,16 @@ Namespace My
 
         Public Property Printer_Settings As New PrinterSettings
 
+        ''' <summary>
+        ''' Mono writes a setting that was read but still holds its default value as empty, so a
+        ''' save would blank it (HeaderType, LanguageInput, ...); giving each value again writes it.
+        ''' </summary>
+        Private Sub MySettings_SettingsSaving(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.SettingsSaving
+            For Each value As System.Configuration.SettingsPropertyValue In PropertyValues
+                value.PropertyValue = value.PropertyValue
+            Next
+        End Sub
+
     End Class
 
 End Namespace
