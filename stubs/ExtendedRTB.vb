@@ -66,7 +66,18 @@ Namespace Global.ExtendedRTB1
             Dim layout As New StringFormat(StringFormatFlags.LineLimit)
             Dim fitted, lines As Integer
             e.Graphics.MeasureString(text, Me.Font, area.Size, layout, fitted, lines)
-            e.Graphics.DrawString(text.Substring(0, fitted), Me.Font, Brushes.Black, area, layout)
+            ' On a printer's Graphics (not a preview's, which has the screen's 96 dpi) Mono draws
+            ' text 4/3 too large and at 100/72 of its place; drawing at 3/4 scale sets it right. Its
+            ' lines then come out a little taller than measured, so the measured text may run on
+            ' to the page's edge rather than lose its last lines.
+            If Type.GetType("Mono.Runtime") IsNot Nothing And e.Graphics.DpiX <> 96 Then
+                Dim state As Drawing2D.GraphicsState = e.Graphics.Save()
+                e.Graphics.ScaleTransform(0.75, 0.75)
+                e.Graphics.DrawString(text.Substring(0, fitted), Me.Font, Brushes.Black, New RectangleF(area.X, area.Y, area.Width / 0.75, e.PageBounds.Height / 0.75), layout)
+                e.Graphics.Restore(state)
+            Else
+                e.Graphics.DrawString(text.Substring(0, fitted), Me.Font, Brushes.Black, area, layout)
+            End If
             Return charFrom + fitted
         End Function
 

@@ -1,0 +1,12 @@
+#!/usr/bin/env bash
+# Stand-in for a printer: a PDF printer from Debian's packages, set up as the default queue.
+# Jobs land as PDF files in ~/PDF.
+set -euo pipefail
+export DEBIAN_FRONTEND=noninteractive
+apt-get install -y cups printer-driver-cups-pdf
+# Pages keep the orientation they are printed in (Ghostscript would turn some of them by their text).
+sed -i 's|^#GSCall \(.*\)-dAutoRotatePages=/PageByPage|GSCall \1-dAutoRotatePages=/None|' /etc/cups/cups-pdf.conf
+pgrep -x cupsd >/dev/null || /usr/sbin/cupsd
+for i in $(seq 30); do lpstat -r 2>/dev/null | grep -q "is running" && break; sleep 1; done
+lpadmin -p PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd
+lpadmin -d PDF
