@@ -201,7 +201,7 @@ Partial Public Class Editor
 
     Private Sub customFormat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' An empty answer or Cancel inserts nothing.
-        Dim customFormat As String = InputBox("Date/time format (for example yyyy-MM-dd HH:mm):", "Zaltaren™ - Editor")
+        Dim customFormat As String = InputBox("Date/time format, for example yyyy-MM-dd:", "Zaltaren™ - Editor")
         If customFormat <> "" Then
             selectedRTB.SelectedText = Format(Date.Now, customFormat)
         End If
