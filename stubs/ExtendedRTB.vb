@@ -32,7 +32,13 @@ Namespace Global.ExtendedRTB1
                     i += 1
                 End If
             End While
-            IO.File.WriteAllText(path, output.ToString(), System.Text.Encoding.ASCII)
+            ' Mono also ends the last line with \par, which reads back as one more line.
+            Dim standard As String = output.ToString()
+            Dim last As Integer = standard.LastIndexOf("\par")
+            If Not Me.Text.EndsWith(vbLf) And last >= 0 AndAlso standard.Substring(last + 4).Trim() = "}" Then
+                standard = standard.Remove(last, 4)
+            End If
+            IO.File.WriteAllText(path, standard, System.Text.Encoding.ASCII)
         End Sub
 
         ''' <summary>
