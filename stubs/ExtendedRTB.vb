@@ -1,6 +1,7 @@
 ' Stand-in for the outside ExtendedRTB1 library, which can't be had here: a RichTextBox with the
-' members the editor calls, and a SelectionFont that does not throw where Mono's does. Mono's RichTextBox has no justified layout, so JustifySelection is a
-' plain stand-in that aligns the selected paragraphs left.
+' members the editor calls, and a SelectionFont that does not throw where Mono's does. Mono's
+' RichTextBox has no justified layout, so JustifySelection is a plain stand-in that aligns the
+' selected paragraphs left.
 Imports System.Drawing.Printing
 
 Namespace Global.ExtendedRTB1
@@ -55,6 +56,31 @@ Namespace Global.ExtendedRTB1
             End Get
             Set(ByVal value As Font)
                 MyBase.SelectionFont = value
+                Me.Modified = True
+            End Set
+        End Property
+
+        ''' <summary>
+        ''' Mono's RichTextBox leaves Modified as it was when the selection's format changes; these
+        ''' setters (and SelectionFont's) set it, so a formatted document counts as changed.
+        ''' </summary>
+        Public Shadows Property SelectionColor As Color
+            Get
+                Return MyBase.SelectionColor
+            End Get
+            Set(ByVal value As Color)
+                MyBase.SelectionColor = value
+                Me.Modified = True
+            End Set
+        End Property
+
+        Public Shadows Property SelectionAlignment As HorizontalAlignment
+            Get
+                Return MyBase.SelectionAlignment
+            End Get
+            Set(ByVal value As HorizontalAlignment)
+                MyBase.SelectionAlignment = value
+                Me.Modified = True
             End Set
         End Property
 

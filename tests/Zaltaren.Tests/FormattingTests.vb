@@ -60,12 +60,13 @@ Public Class FormattingTests
     End Sub
 
     <Fact>
-    Public Sub AlignmentIsSetAndChecked()
+    Public Sub AlignmentIsSetCheckedAndMarksTheDocumentChanged()
         Using editor = EditorWith(RtfFile("aligned"))
             editor.CenterToolStripButton.PerformClick()
             Assert.Equal(HorizontalAlignment.Center, Box(editor, 0).SelectionAlignment)
             Pump()
             Assert.True(editor.CenterToolStripMenuItem.Checked)
+            Assert.Equal("Changed", Box(editor, 0).Tag)
             Assert.False(editor.LeftToolStripButton.Checked)
             editor.RightToolStripMenuItem.PerformClick()
             Pump()
