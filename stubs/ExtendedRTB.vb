@@ -10,9 +10,12 @@ Namespace Global.ExtendedRTB1
         Inherits RichTextBox
 
         ''' <summary>
-        ''' Writes standard RTF. Mono writes each character above U+00FF as \' plus its hex code
-        ''' with no padding, which reads back as other text; each \' escape stands for the next
-        ''' non-ASCII character of Text, so it is rewritten as \uN? with that character's code.
+        ''' Writes standard RTF. Mono writes each character above U+007F as \' plus its hex code
+        ''' with no padding (U+0B85 is \'B85), which reads back as other text, and where a run of
+        ''' text holds \, { or }, it escapes backslashes and braces only over the run's first
+        ''' characters (as many as the run had before the \' escapes lengthened it). Each run of
+        ''' Mono's output is matched with the text it stands for (MonoText) and written again with
+        ''' \uN? for each character above U+007F and \, { and } escaped.
         ''' </summary>
         Public Overloads Sub SaveFile(ByVal path As String)
             If Type.GetType("Mono.Runtime") Is Nothing Then
@@ -20,31 +23,71 @@ Namespace Global.ExtendedRTB1
                 Return
             End If
             Dim rtf As String = Me.Rtf
-            Dim wide As New Queue(Of Char)(Me.Text.Where(Function(c) AscW(c) > &H7F))
-            Dim output As New System.Text.StringBuilder
-            Dim i As Integer = 0
+            Dim text As String = Me.Text
+            ' The text starts after the generator group that ends Mono's header.
+            Dim i As Integer = rtf.IndexOf("Mono RichTextBox;}") + "Mono RichTextBox;}".Length
+            Dim output As New System.Text.StringBuilder(rtf.Substring(0, i))
+            Dim p As Integer = 0
             While i < rtf.Length
-                If rtf(i) = "\"c AndAlso i + 1 < rtf.Length AndAlso rtf(i + 1) = "'"c AndAlso wide.Count > 0 Then
-                    Dim code As Integer = AscW(wide.Dequeue())
-                    output.Append("\u" & If(code > Short.MaxValue, code - &H10000, code) & "?")
-                    i += 2 + Hex(code).Length
+                If rtf(i) = "\"c AndAlso i + 1 < rtf.Length AndAlso Char.IsLetter(rtf(i + 1)) Then
+                    ' A control word. Each \par stands for a line break of the text; Mono also
+                    ' ends the last line with one, which would read back as one more line.
+                    Dim j As Integer = i + 1
+                    While Char.IsLetterOrDigit(rtf(j)) Or rtf(j) = "-"c
+                        j += 1
+                    End While
+                    If rtf(j) = " "c Then j += 1
+                    Dim word As String = rtf.Substring(i + 1, j - i - 1).Trim()
+                    If word <> "par" Or p < text.Length Then output.Append(rtf, i, j - i)
+                    If word = "par" And p < text.Length Then p += 1
+                    i = j
                 Else
-                    output.Append(rtf(i))
-                    i += 1
+                    ' The longest run of the line's text that Mono's output goes on with.
+                    Dim lineEnd As Integer = If(p < text.Length, text.IndexOf(vbLf, p), -1)
+                    Dim length As Integer = If(lineEnd < 0, text.Length, lineEnd) - p
+                    Dim written As String = ""
+                    While length > 0
+                        written = MonoText(text.Substring(p, length))
+                        If String.CompareOrdinal(rtf, i, written, 0, written.Length) = 0 Then Exit While
+                        length -= 1
+                    End While
+                    If length = 0 Then
+                        output.Append(rtf(i))
+                        i += 1
+                    Else
+                        For Each c As Char In text.Substring(p, length)
+                            Dim code As Integer = AscW(c)
+                            output.Append(If(code > &H7F, "\u" & If(code > Short.MaxValue, code - &H10000, code) & "?", If("\{}".Contains(c), "\" & c, c.ToString())))
+                        Next
+                        i += written.Length
+                        p += length
+                    End If
                 End If
             End While
-            ' Mono also ends the last line with \par, which reads back as one more line.
-            Dim standard As String = output.ToString()
-            Dim last As Integer = standard.LastIndexOf("\par")
-            If Not Me.Text.EndsWith(vbLf) And last >= 0 AndAlso standard.Substring(last + 4).Trim() = "}" Then
-                standard = standard.Remove(last, 4)
-            End If
-            IO.File.WriteAllText(path, standard, System.Text.Encoding.ASCII)
+            IO.File.WriteAllText(path, output.ToString(), System.Text.Encoding.ASCII)
         End Sub
 
         ''' <summary>
+        ''' The text of one run as Mono's RichTextBox writes it into its RTF.
+        ''' </summary>
+        Private Shared Function MonoText(ByVal run As String) As String
+            Dim written As New System.Text.StringBuilder
+            For Each c As Char In run
+                written.Append(If(AscW(c) > &H7F, "\'" & Hex(AscW(c)), c.ToString()))
+            Next
+            If run.IndexOfAny("\{}".ToCharArray()) >= 0 Then
+                written.Replace("\", "\\", 0, run.Length)
+                written.Replace("{", "\{", 0, run.Length)
+                written.Replace("}", "\}", 0, run.Length)
+            End If
+            Return written.ToString()
+        End Function
+
+        ''' <summary>
         ''' Mono's SelectionFont throws NullReferenceException in some places, such as on the empty
-        ''' line that Enter makes at the end of the text; there the box's own font is given.
+        ''' line that Enter makes at the end of the text; there the box's own font is given. Its
+        ''' SelectionFont and SelectionColor setters throw it too when the selection ends after a
+        ''' line break, once the format is set (while placing the caret); that is passed over.
         ''' </summary>
         Public Shadows Property SelectionFont As Font
             Get
@@ -55,7 +98,10 @@ Namespace Global.ExtendedRTB1
                 End Try
             End Get
             Set(ByVal value As Font)
-                MyBase.SelectionFont = value
+                Try
+                    MyBase.SelectionFont = value
+                Catch ex As NullReferenceException
+                End Try
                 Me.Modified = True
             End Set
         End Property
@@ -69,7 +115,10 @@ Namespace Global.ExtendedRTB1
                 Return MyBase.SelectionColor
             End Get
             Set(ByVal value As Color)
-                MyBase.SelectionColor = value
+                Try
+                    MyBase.SelectionColor = value
+                Catch ex As NullReferenceException
+                End Try
                 Me.Modified = True
             End Set
         End Property

@@ -42,7 +42,7 @@ Public Class EditorTests
     <Fact>
     Public Sub EditingMarksTheDocumentAndSaveWritesTamilThatOpensAgain()
         Dim path = RtfFile("")
-        Dim tamil As String = ChrW(&HB85) & ChrW(&HBAE) & ChrW(&HBCD) & ChrW(&HBAE) & ChrW(&HBBE) & " 5"
+        Dim tamil As String = ChrW(&HB85) & ChrW(&HBAE) & ChrW(&HBCD) & ChrW(&HBAE) & ChrW(&HBBE) & " {\'5}" & vbLf & "x"
         Using editor = EditorWith(path)
             Box(editor, 0).SelectedText = tamil
             Pump()
