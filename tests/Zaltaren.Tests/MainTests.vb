@@ -32,6 +32,7 @@ Public Class MainTests
         Assert.Equal(Color.Yellow.ToArgb(), Zaltaren.My.Settings.BGColor.ToArgb())
         Assert.Equal(New Point(800, 600), Zaltaren.My.Settings.ImageResizeMax)
         Assert.NotNull(main.picHeader.Image)
+        main.Close()
         Zaltaren.My.Settings.Reset()
     End Sub
 
