@@ -94,21 +94,25 @@ Partial Public Class Editor
    ''' Keeps the style and alignment checks showing the selection's format.
    ''' </summary>
    Private Sub inputBG_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles inputBG.Tick
-      If selectedRTB Is Nothing OrElse selectedRTB.SelectionFont Is Nothing Then Exit Sub
+      If selectedRTB Is Nothing Then Exit Sub
+      ' Read once a tick: the timer fires every millisecond.
+      Dim font As Font = selectedRTB.SelectionFont
+      If font Is Nothing Then Exit Sub
+      Dim alignment As HorizontalAlignment = selectedRTB.SelectionAlignment
 
-      BoldToolStripMenuItem.Checked = selectedRTB.SelectionFont.Bold
-      BoldToolStripButton.Checked = selectedRTB.SelectionFont.Bold
-      ItalicToolStripMenuItem.Checked = selectedRTB.SelectionFont.Italic
-      ItalicToolStripButton.Checked = selectedRTB.SelectionFont.Italic
-      UnderlineToolStripMenuItem.Checked = selectedRTB.SelectionFont.Underline
-      UnderlineToolStripButton.Checked = selectedRTB.SelectionFont.Underline
-      StrikeoutToolStripMenuItem.Checked = selectedRTB.SelectionFont.Strikeout
-      StrikeOutToolStripButton.Checked = selectedRTB.SelectionFont.Strikeout
-      LeftToolStripMenuItem.Checked = selectedRTB.SelectionAlignment = HorizontalAlignment.Left
+      BoldToolStripMenuItem.Checked = font.Bold
+      BoldToolStripButton.Checked = font.Bold
+      ItalicToolStripMenuItem.Checked = font.Italic
+      ItalicToolStripButton.Checked = font.Italic
+      UnderlineToolStripMenuItem.Checked = font.Underline
+      UnderlineToolStripButton.Checked = font.Underline
+      StrikeoutToolStripMenuItem.Checked = font.Strikeout
+      StrikeOutToolStripButton.Checked = font.Strikeout
+      LeftToolStripMenuItem.Checked = alignment = HorizontalAlignment.Left
       LeftToolStripButton.Checked = LeftToolStripMenuItem.Checked
-      CenterToolStripMenuItem.Checked = selectedRTB.SelectionAlignment = HorizontalAlignment.Center
+      CenterToolStripMenuItem.Checked = alignment = HorizontalAlignment.Center
       CenterToolStripButton.Checked = CenterToolStripMenuItem.Checked
-      RightToolStripMenuItem.Checked = selectedRTB.SelectionAlignment = HorizontalAlignment.Right
+      RightToolStripMenuItem.Checked = alignment = HorizontalAlignment.Right
       RightToolStripButton.Checked = RightToolStripMenuItem.Checked
    End Sub
 
