@@ -87,7 +87,25 @@ Partial Public Class Editor
     Private Sub docTabs_ControlRemoved(ByVal sender As Object, ByVal e As ControlEventArgs) Handles docTabs.ControlRemoved
         ' With the last tab gone Mono's TabControl keeps its selected index and throws when it
         ' paints, so it is hidden at once, showing "No open documents" behind it.
+        Dim wasSelected As Boolean = e.Control.Visible
         docTabs.Visible = docTabs.TabCount > 0
+        If wasSelected And docTabs.SelectedIndex >= docTabs.TabCount Then
+            ' The last of several tabs was selected: Mono selects the one before it only after this
+            ' event, and first moves the focus from the closed box to the tab control, which throws.
+            ' Hidden till then, it is shown again with the new document's box focused.
+            docTabs.Visible = False
+            If docTabs.TabCount > 0 Then
+                BeginInvoke(New MethodInvoker(Sub()
+                                                  docTabs.Show()
+                                                  docTabs.SelectedTab.Controls(0).Focus()
+                                              End Sub))
+            End If
+        ElseIf wasSelected Then
+            ' Mono leaves the tab that takes the selected one's place hidden; the first tab is
+            ' selected instead, as on Windows.
+            docTabs.SelectedIndex = -1
+            docTabs.SelectedIndex = 0
+        End If
         ' A closed document's entry leaves the Navigate menu with its tab.
         For Each item As ToolStripItem In NavigateToolStripMenuItem.DropDownItems
             If item.Tag Is e.Control Then

@@ -88,6 +88,28 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub ClosingTheSelectedDocumentLeavesAnotherSelectedForCommands()
+        Using editor = ShowEditor(New Zaltaren.Editor)
+            editor.NewToolStripButton.PerformClick()
+            editor.NewToolStripButton.PerformClick()
+            Box(editor, 2).Focus()
+            Pump()
+            editor.CloseToolStripMenuItem.PerformClick()
+            Pump()
+            Assert.Equal(2, editor.docTabs.TabPages.Count)
+            Assert.True(editor.docTabs.SelectedTab.Controls(0).Visible)
+            editor.docTabs.SelectedIndex = 0
+            Pump()
+            editor.CloseToolStripMenuItem.PerformClick()
+            Pump()
+            Assert.Equal("Untitled 2", editor.docTabs.SelectedTab.Text)
+            Assert.True(Box(editor, 0).Visible)
+            editor.ToolStripMenuItem3.PerformClick()
+            Assert.Equal(ChrW(&HBE7), Box(editor, 0).Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StatusBarFollowsTheCaret()
         Using editor = EditorWith(RtfFile("ab" & vbLf & "cd"))
             Box(editor, 0).Select(4, 0)
