@@ -87,6 +87,15 @@ Public Class Main
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' This closes every open form, editors included, not just this one.
+        ' Under Mono, Application.Exit closes this form first, and an editor's save questions then
+        ' answer Cancel unseen; so the other forms are closed first, each with its own questions,
+        ' and one that stays open (Cancel) keeps the program running.
+        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            If form IsNot Me And form.Visible Then
+                form.Close()
+                If form.Visible Then Return
+            End If
+        Next
         Application.Exit()
     End Sub
 End Class

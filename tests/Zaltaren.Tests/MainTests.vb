@@ -50,6 +50,32 @@ Public Class MainTests
     End Sub
 
     <Fact>
+    Public Sub QuitApplicationAsksSavesAndClosesEveryForm()
+        Dim path = RtfFile("kept")
+        Dim main As New Zaltaren.Main
+        main.Show()
+        Dim editor = EditorWith(path)
+        Box(editor, 0).AppendText(" and saved")
+        Box(editor, 0).Tag = "Changed"
+        editor.NewToolStripButton.PerformClick()
+        Box(editor, 1).Tag = "Changed"
+        ' The save question about the untitled document is answered No. In the running program a
+        ' question asked once the main window has closed is answered Cancel unseen.
+        Dim askedWhileMainStood As Boolean
+        Using answer As New Timer With {.Interval = 100, .Enabled = True}
+            AddHandler answer.Tick, Sub()
+                                        For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                            If form.Modal Then form.DialogResult = DialogResult.No : askedWhileMainStood = main.Visible
+                                        Next
+                                    End Sub
+            main.Button2.PerformClick()
+        End Using
+        Assert.True(askedWhileMainStood)
+        Assert.Equal("kept and saved", TextOf(path))
+        Assert.True(editor.IsDisposed And main.IsDisposed)
+    End Sub
+
+    <Fact>
     Public Sub AboutShowsTheProgramsNameVersionAndDescription()
         Using about As New Zaltaren.AboutZaltaren
             about.Show()
