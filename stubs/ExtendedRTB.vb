@@ -88,9 +88,13 @@ Namespace Global.ExtendedRTB1
         ''' line that Enter makes at the end of the text; there the box's own font is given. Its
         ''' SelectionFont and SelectionColor setters throw it too when the selection ends after a
         ''' line break, once the format is set (while placing the caret); that is passed over.
+        ''' Its getter also reads the selection's length from a field that only Select sets, so for
+        ''' a selection made with the keyboard or mouse it gives the font of the text before it;
+        ''' the field is given the selection's length first.
         ''' </summary>
         Public Shadows Property SelectionFont As Font
             Get
+                GetType(TextBoxBase).GetField("selection_length", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.SetValue(Me, If(SelectionLength = 0, -1, SelectionLength))
                 Try
                     Return MyBase.SelectionFont
                 Catch ex As NullReferenceException

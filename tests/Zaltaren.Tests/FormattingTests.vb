@@ -47,6 +47,30 @@ Public Class FormattingTests
     End Sub
 
     <Fact>
+    Public Sub StylesToggleOnASelectionMadeWithTheKeyboard()
+        Using editor = EditorWith(RtfFile("plain BOLD plain"))
+            Dim box As ExtendedRTB = Helpers.Box(editor, 0)
+            box.Focus()
+            Pump()
+            ' The keys go through the X server (xdotool) to the box under the pointer.
+            Dim pointer = box.PointToScreen(New Point(50, 50))
+            Diagnostics.Process.Start("xdotool", "mousemove " & pointer.X & " " & pointer.Y & " key Home Right Right Right Right Right Right shift+Right shift+Right shift+Right shift+Right").WaitForExit()
+            Pump()
+            Assert.Equal("BOLD", box.SelectedText)
+            editor.BoldToolStripMenuItem.PerformClick()
+            Pump()
+            Assert.True(editor.BoldToolStripButton.Checked)
+            editor.BoldToolStripMenuItem.PerformClick()
+            Pump()
+            Assert.False(editor.BoldToolStripButton.Checked)
+            editor.BoldToolStripButton.PerformClick()
+            editor.ItalicToolStripButton.PerformClick()
+            box.Select(6, 4)
+            Assert.Equal(FontStyle.Bold Or FontStyle.Italic, box.SelectionFont.Style)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FontAndSizeBoxesApplyToTheSelection()
         Using editor = EditorWith(RtfFile("sized"))
             Dim box As ExtendedRTB = Helpers.Box(editor, 0)
