@@ -148,21 +148,22 @@ Namespace Global.ExtendedRTB1
         Public Function Print(ByVal charFrom As Integer, ByVal charTo As Integer, ByVal e As PrintPageEventArgs) As Integer
             Dim text As String = Me.Text.Substring(charFrom, charTo - charFrom)
             Dim area As RectangleF = e.MarginBounds
+            Dim font As Font = Me.Font
             Dim layout As New StringFormat(StringFormatFlags.LineLimit)
             Dim fitted, lines As Integer
-            e.Graphics.MeasureString(text, Me.Font, area.Size, layout, fitted, lines)
+            Dim state As Drawing2D.GraphicsState = e.Graphics.Save()
             ' On a printer's Graphics (not a preview's, which has the screen's 96 dpi) Mono draws
-            ' text 4/3 too large and at 100/72 of its place; drawing at 3/4 scale sets it right. Its
-            ' lines then come out a little taller than measured, so the measured text may run on
-            ' to the page's edge rather than lose its last lines.
+            ' text 4/3 too large, and in hundredths of an inch it places and wraps it as if they
+            ' were points. In points it lays text out where it is asked to, and a font 3/4 the size
+            ' comes out at its size; so the page is measured and drawn that way.
             If Type.GetType("Mono.Runtime") IsNot Nothing And e.Graphics.DpiX <> 96 Then
-                Dim state As Drawing2D.GraphicsState = e.Graphics.Save()
-                e.Graphics.ScaleTransform(0.75, 0.75)
-                e.Graphics.DrawString(text.Substring(0, fitted), Me.Font, Brushes.Black, New RectangleF(area.X, area.Y, area.Width / 0.75, e.PageBounds.Height / 0.75), layout)
-                e.Graphics.Restore(state)
-            Else
-                e.Graphics.DrawString(text.Substring(0, fitted), Me.Font, Brushes.Black, area, layout)
+                e.Graphics.PageUnit = GraphicsUnit.Point
+                area = New RectangleF(area.X * 0.72F, area.Y * 0.72F, area.Width * 0.72F, area.Height * 0.72F)
+                font = New Font(font.FontFamily, font.SizeInPoints * 0.75F, font.Style)
             End If
+            e.Graphics.MeasureString(text, font, area.Size, layout, fitted, lines)
+            e.Graphics.DrawString(text.Substring(0, fitted), font, Brushes.Black, area, layout)
+            e.Graphics.Restore(state)
             Return charFrom + fitted
         End Function
 

@@ -52,4 +52,40 @@ Public Class InsertAndPrintTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub PrintedPagesHoldEveryWordInsideTheirMargins()
+        Dim document = String.Join(vbLf, Enumerable.Range(1, 40).Select(Function(p) String.Join(" ", Enumerable.Range(1, 30).Select(Function(i) "p" & p & "w" & i)) & " " & ChrW(&HB85) & ChrW(&HBAE) & ChrW(&HBBE)))
+        Dim folder As New IO.DirectoryInfo(IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF"))
+        Dim started As Date = Date.Now.AddSeconds(-1)
+        Using editor = EditorWith(RtfFile(document))
+            editor.PrintDocument1.PrintController = New Drawing.Printing.StandardPrintController
+            editor.PrintDocument1.Print()
+        End Using
+        ' The PDF printer (stubs/pdf-printer.sh) writes the job to ~/PDF; pdftotext gives each word's box.
+        Dim pdf As String = Nothing
+        For i As Integer = 1 To 60
+            Threading.Thread.Sleep(500)
+            folder.Refresh()
+            pdf = If(folder.Exists, folder.GetFiles("*.pdf").Where(Function(f) f.LastWriteTime > started).Select(Function(f) f.FullName).FirstOrDefault(), Nothing)
+            If pdf IsNot Nothing Then Exit For
+        Next
+        Threading.Thread.Sleep(1000)
+        Dim pdftotext = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-bbox """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim boxes As String = pdftotext.StandardOutput.ReadToEnd()
+        ' Each word lies inside the page's default one-inch (72 pt) margins, and every word is there.
+        Dim printed As New List(Of String)
+        For Each page As String In boxes.Split({"<page "}, StringSplitOptions.RemoveEmptyEntries).Skip(1)
+            Dim size = System.Text.RegularExpressions.Regex.Match(page, "width=""([\d.]+)"" height=""([\d.]+)""")
+            For Each word As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(page, "xMin=""([\d.]+)"" yMin=""([\d.]+)"" xMax=""([\d.]+)"" yMax=""([\d.]+)"">([^<]*)<")
+                Dim v = Enumerable.Range(1, 4).Select(Function(k) CDbl(word.Groups(k).Value)).ToArray()
+                Assert.InRange(v(0), 71, CDbl(size.Groups(1).Value) - 71)
+                Assert.InRange(v(2), 71, CDbl(size.Groups(1).Value) - 71)
+                Assert.InRange(v(1), 71, CDbl(size.Groups(2).Value) - 71)
+                Assert.InRange(v(3), 71, CDbl(size.Groups(2).Value) - 71)
+                If word.Groups(5).Value.StartsWith("p") Then printed.Add(word.Groups(5).Value)
+            Next
+        Next
+        Assert.Equal(document.Split({" "c, vbLf(0)}).Where(Function(w) w.StartsWith("p")), printed)
+    End Sub
+
 End Class
