@@ -61,15 +61,15 @@ Public Class InsertAndPrintTests
             editor.PrintDocument1.PrintController = New Drawing.Printing.StandardPrintController
             editor.PrintDocument1.Print()
         End Using
-        ' The PDF printer (stubs/pdf-printer.sh) writes the job to ~/PDF; pdftotext gives each word's box.
+        ' The PDF printer (stubs/pdf-printer.sh) writes the job to ~/PDF (done once it has not changed
+        ' for two seconds); pdftotext gives each word's box.
         Dim pdf As String = Nothing
         For i As Integer = 1 To 60
             Threading.Thread.Sleep(500)
             folder.Refresh()
-            pdf = If(folder.Exists, folder.GetFiles("*.pdf").Where(Function(f) f.LastWriteTime > started).Select(Function(f) f.FullName).FirstOrDefault(), Nothing)
+            pdf = If(folder.Exists, folder.GetFiles("*.pdf").Where(Function(f) f.LastWriteTime > started And f.LastWriteTime < Date.Now.AddSeconds(-2)).Select(Function(f) f.FullName).FirstOrDefault(), Nothing)
             If pdf IsNot Nothing Then Exit For
         Next
-        Threading.Thread.Sleep(1000)
         Dim pdftotext = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-bbox """ & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim boxes As String = pdftotext.StandardOutput.ReadToEnd()
         ' Each word lies inside the page's default one-inch (72 pt) margins, and every word is there.
