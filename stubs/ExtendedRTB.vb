@@ -83,6 +83,9 @@ Namespace Global.ExtendedRTB1
             Return written.ToString()
         End Function
 
+        ' Mono's private selection length, which only Select sets (read once, not on every get).
+        Private Shared ReadOnly SelectionLengthField As Reflection.FieldInfo = GetType(TextBoxBase).GetField("selection_length", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+
         ''' <summary>
         ''' Mono's SelectionFont throws NullReferenceException in some places, such as on the empty
         ''' line that Enter makes at the end of the text; there the box's own font is given. Its
@@ -94,7 +97,7 @@ Namespace Global.ExtendedRTB1
         ''' </summary>
         Public Shadows Property SelectionFont As Font
             Get
-                GetType(TextBoxBase).GetField("selection_length", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.SetValue(Me, If(SelectionLength = 0, -1, SelectionLength))
+                SelectionLengthField?.SetValue(Me, If(SelectionLength = 0, -1, SelectionLength))
                 Try
                     Return MyBase.SelectionFont
                 Catch ex As NullReferenceException
