@@ -213,7 +213,7 @@ Partial Public Class Editor
    ''' <summary>
    ''' These flags carry state from one key to the next where the text alone cannot show it. Each
    ''' letter key clears the flags it does not use, so a flag normally affects only the following
-   ''' letter. Keys not handled below, such as digits and Space, leave the flags unchanged.
+   ''' letter. Keys not handled below, such as digits, leave the flags unchanged.
    ''' </summary>
    Dim UyirMeia As Boolean
    Dim UyirA As Boolean
@@ -512,6 +512,7 @@ Partial Public Class Editor
                                     ' The U+0BCD was already removed by the A that set UyirMeia,
                                     ' so nothing is deleted here.
                                     If UyirMeia = True Then
+                                       UyirMeia = False
                                        SendKeys.Send(ChrW(&HBC8))
                                     Else
                                        If UyirA = True Then
@@ -549,9 +550,12 @@ Partial Public Class Editor
             If MeiNa = True Then
                MeiNa = False
                Dim intCursorLocation As Integer = selectedRTB.SelectionStart
-               ' Uses caret - 2 with no length guard, relying on MeiNa meaning N's two-character
-               ' pair sits just before the caret.
-               Dim Previouschar As Char = selectedRTB.Text.Chars(intCursorLocation - 2)
+               ' The caret may have moved since N, so near the start of the text Previouschar
+               ' stays at the default Char instead of indexing out of range.
+               Dim Previouschar As Char
+               If intCursorLocation > 1 Then
+                  Previouschar = selectedRTB.Text.Chars(intCursorLocation - 2)
+               End If
                If Previouschar = ChrW(&HBA9) Or Previouschar = ChrW(&HBA3) Then
                   SendKeys.Send("{BACKSPACE}")
                   SendKeys.Send("{BACKSPACE}")
@@ -570,8 +574,8 @@ Partial Public Class Editor
             UyirMeia = False
             If MeiNa = True Then
                Dim intCursorLocation As Integer = selectedRTB.SelectionStart
-               ' This guard keeps Chars(caret - 2) in range when the text is short.
-               If selectedRTB.Text.Length > 2 Then
+               ' This guard keeps Chars(caret - 2) in range when the caret is near the start.
+               If intCursorLocation > 1 Then
                   Dim Previouschar As Char = selectedRTB.Text.Chars(intCursorLocation - 2)
                   MeiNa = False
                   If Previouschar = ChrW(&HBA9) Or Previouschar = ChrW(&HBA3) Then
@@ -654,14 +658,19 @@ Partial Public Class Editor
                   Previouschar2 = selectedRTB.Text.Chars(intCursorLocation - 2)
                End If
                ' UyirO comes from the previous O. Checking it first means a second plain O
-               ' replaces that character with U+0BC2, while Shift+O appends U+0B93.
+               ' replaces that character with U+0BC2, or a standalone U+0B92 with U+0B8A, while
+               ' Shift+O appends U+0B93.
                If UyirO Then
                   UyirO = False
                   If bIsShiftDown Then
                      SendKeys.Send(ChrW(&HB93))
                   Else
                      SendKeys.Send("{BACKSPACE}")
-                     SendKeys.Send(ChrW(&HBC2))
+                     If Previouschar = ChrW(&HB92) Then
+                        SendKeys.Send(ChrW(&HB8A))
+                     Else
+                        SendKeys.Send(ChrW(&HBC2))
+                     End If
                   End If
                Else
                   If Previouschar = ChrW(&HBCD) Then
@@ -876,9 +885,9 @@ Partial Public Class Editor
             If MeiNa = True Then
                MeiNa = False
             End If
-         ElseIf e.KeyCode = Keys.Enter Then
-            ' Enter is not suppressed, so the newline is typed normally. All flags are cleared so
-            ' composition does not continue onto the new line.
+         ElseIf e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Space Then
+            ' Enter and Space are not suppressed, so they are typed normally. All flags are cleared
+            ' so composition does not continue onto the new line or word.
             MeiNa = False
             MeiCa = False
             UyirO = False
@@ -886,6 +895,17 @@ Partial Public Class Editor
             UyirMeia = False
          End If
       End If
+   End Sub
+
+   ''' <summary>
+   ''' A click moves the caret away from the letters the flags describe, so it clears them all.
+   ''' </summary>
+   Private Sub RichTextBox_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+      MeiNa = False
+      MeiCa = False
+      UyirO = False
+      UyirA = False
+      UyirMeia = False
    End Sub
 
    Public Sub ClearTabs()

@@ -56,6 +56,7 @@ Partial Public Class Editor
 
         AddHandler newRichTextBox.LinkClicked, AddressOf LinkClicked
         AddHandler newRichTextBox.KeyDown, AddressOf RichTextBox_KeyDown
+        AddHandler newRichTextBox.MouseDown, AddressOf RichTextBox_MouseDown
 
         ' The file is loaded before the tab and menu entry are added. If loading throws, the
         ' catch shows the error and no tab or Navigate item is created.

@@ -24,11 +24,37 @@ Public Class TransliterationTests
     <InlineData("kaNini", "0B95 0BA3 0BBF 0BA9 0BBF")>
     <InlineData("shri", "0BB8 0BCD 0BB0 0BC0")>
     <InlineData("kA", "0B95 0BBE")>
+    <InlineData("kaii", "0B95 0BC8 0B87")>
+    <InlineData("ka i", "0B95 0020 0B87")>
+    <InlineData("oo", "0B8A")>
     Public Sub TamilKeysBecomeTamilLetters(ByVal keys As String, ByVal expected As String)
         Using editor = ShowEditor(New Zaltaren.Editor)
             editor.TamilToolStripMenuItem.PerformClick()
             Dim letters = String.Concat(expected.Split(" "c).Select(Function(code) ChrW(Convert.ToInt32(code, 16))))
             Assert.Equal(letters, Typed(editor, keys))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LettersAfterNWithTheCaretMovedAwayTypeTheirOwnLetters()
+        Using editor = ShowEditor(New Zaltaren.Editor)
+            editor.TamilToolStripMenuItem.PerformClick()
+            Dim box As ExtendedRTB = Helpers.Box(editor, 0)
+            box.AppendText("xyz")
+            Typed(editor, "n")
+            box.Select(0, 0)
+            Assert.Equal(ChrW(&HB95) & ChrW(&HBCD), Typed(editor, "k").Substring(0, 2))
+            Typed(editor, "n")
+            box.Select(0, 0)
+            Assert.Equal(ChrW(&HB9C) & ChrW(&HBCD), Typed(editor, "j").Substring(0, 2))
+            ' After N, a click (through the X server) between x and y, then G: nothing is deleted.
+            Typed(editor, "n")
+            Dim place = box.PointToScreen(box.GetPositionFromCharIndex(box.Text.IndexOf("y")))
+            Diagnostics.Process.Start("xdotool", "mousemove " & place.X + 1 & " " & place.Y + 5 & " click 1").WaitForExit()
+            Pump()
+            Dim before As String = box.Text
+            Assert.Equal(before.Insert(box.SelectionStart, ChrW(&HB95) & ChrW(&HBCD)), Typed(editor, "g"))
+            Assert.Equal("x", before.Substring(box.SelectionStart - 3, 1))
         End Using
     End Sub
 
