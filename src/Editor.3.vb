@@ -403,9 +403,8 @@ Partial Public Class Editor
                         selectedTab.Tag = "OpenDoc:" & saveAsDialog.FileName
                         docTabs.TabPages.Remove(selectedTab)
                     Else
-                        ' Cancelling the Save As dialog still removes the tab, and its text is not
-                        ' written anywhere.
-                        docTabs.TabPages.Remove(selectedTab)
+                        ' Cancelling the Save As dialog keeps the tab and its text, as Cancel does.
+                        Return
                     End If
                 ElseIf result = Windows.Forms.DialogResult.No Then
                     docTabs.TabPages.Remove(selectedTab)
@@ -463,7 +462,8 @@ Partial Public Class Editor
                                 tab.Tag = "OpenDoc:" & saveAsDialog.FileName
                                 docTabs.TabPages.Remove(tab)
                             Else
-                                docTabs.TabPages.Remove(tab)
+                                ' Cancelling the Save As dialog stops here as Cancel does.
+                                Return
                             End If
                         ElseIf result = Windows.Forms.DialogResult.No Then
                             docTabs.TabPages.Remove(tab)

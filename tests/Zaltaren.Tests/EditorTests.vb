@@ -88,6 +88,30 @@ Public Class EditorTests
     End Sub
 
     <Fact>
+    Public Sub CancellingTheSaveDialogOnCloseKeepsTheChangedDocument()
+        Using editor = ShowEditor(New Zaltaren.Editor)
+            Box(editor, 0).AppendText("kept")
+            Box(editor, 0).Tag = "Changed"
+            ' The save question is answered Yes, the save dialog then Cancel.
+            Dim answers As New Queue(Of DialogResult)
+            Using answer As New Timer With {.Interval = 100, .Enabled = True}
+                AddHandler answer.Tick, Sub()
+                                            For Each form As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                                If form.Modal And answers.Count > 0 Then form.DialogResult = answers.Dequeue()
+                                            Next
+                                        End Sub
+                For Each closeItem As ToolStripMenuItem In {editor.CloseToolStripMenuItem, editor.CloseAllToolStripMenuItem}
+                    answers = New Queue(Of DialogResult)({DialogResult.Yes, DialogResult.Cancel})
+                    closeItem.PerformClick()
+                    Pump()
+                    Assert.Equal(0, answers.Count)
+                    Assert.Equal("kept", Box(editor, 0).Text)
+                Next
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClosingTheSelectedDocumentLeavesAnotherSelectedForCommands()
         Using editor = ShowEditor(New Zaltaren.Editor)
             editor.NewToolStripButton.PerformClick()
