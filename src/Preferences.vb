@@ -107,8 +107,10 @@ Public Class Preferences
         My.Settings.BGColor = BGC.BackColor
         My.Settings.FGColor = FGC.BackColor
 
-        ' Image Size
-        My.Settings.ImageResizeMax = New Point(MaskedTextBox1.Text, MaskedTextBox2.Text)
+        ' Image Size: with a box left empty, the previously saved size is kept.
+        If MaskedTextBox1.Text <> "" And MaskedTextBox2.Text <> "" Then
+            My.Settings.ImageResizeMax = New Point(MaskedTextBox1.Text, MaskedTextBox2.Text)
+        End If
 
         ' Reload re-reads the values just saved.
         My.Settings.Save()

@@ -32,6 +32,13 @@ Public Class MainTests
         Assert.Equal(Color.Yellow.ToArgb(), Zaltaren.My.Settings.BGColor.ToArgb())
         Assert.Equal(New Point(800, 600), Zaltaren.My.Settings.ImageResizeMax)
         Assert.NotNull(main.picHeader.Image)
+        ' A size box left empty keeps the saved size.
+        Using preferences As New Zaltaren.Preferences
+            preferences.Show(main)
+            preferences.MaskedTextBox1.Text = ""
+            preferences.btnPreferences.PerformClick()
+        End Using
+        Assert.Equal(New Point(800, 600), Zaltaren.My.Settings.ImageResizeMax)
         main.Close()
         Zaltaren.My.Settings.Reset()
     End Sub
