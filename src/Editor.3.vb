@@ -554,6 +554,7 @@ Partial Public Class Editor
                             ' A resized image has already been pasted, so this skips the full-size
                             ' insert below. Answering No, or not confirming the resize dialog,
                             ' falls through and inserts the original size.
+                            imageToInsert.Dispose()
                             Continue For
                         End If
                     End If
@@ -566,6 +567,7 @@ Partial Public Class Editor
                 If clipboardData IsNot Nothing Then
                     Clipboard.SetDataObject(clipboardData)
                 End If
+                imageToInsert.Dispose()
             Next
 
         End If

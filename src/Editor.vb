@@ -234,7 +234,7 @@ Partial Public Class Editor
         '
         'PrintToolStripMenuItem
         '
-        Me.PrintToolStripMenuItem.Image = My.Resources.Resources.paste16
+        Me.PrintToolStripMenuItem.Image = My.Resources.Resources.print16
         Me.PrintToolStripMenuItem.Name = "PrintToolStripMenuItem"
         Me.PrintToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
         Me.PrintToolStripMenuItem.Size = New System.Drawing.Size(197, 22)
