@@ -75,7 +75,7 @@ Partial Class Editor
     Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ArialUnicodeMSToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VijayaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BoldToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CenterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClearClipboardToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

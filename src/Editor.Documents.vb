@@ -125,7 +125,7 @@ Partial Public Class Editor
             MessageBox.Show("Cannot set Latha font! Maybe the font isn't installed.", "Zaltaren™ - Editor", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
-    Private Sub ArialUnicodeMSToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArialUnicodeMSToolStripMenuItem.Click
+    Private Sub VijayaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VijayaToolStripMenuItem.Click
         Try
             selectedRTB.SelectionFont = New Font("Vijaya", selectedRTB.SelectionFont.Size, selectedRTB.SelectionFont.Style)
         Catch ex As Exception

@@ -42,7 +42,7 @@ Partial Public Class Editor
         Me.FontToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UnicodeFontsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LathaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ArialUnicodeMSToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.VijayaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SelectFromInstalledFontsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.TextAligningToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LeftToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -377,7 +377,7 @@ Partial Public Class Editor
         '
         'UnicodeFontsToolStripMenuItem
         '
-        Me.UnicodeFontsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LathaToolStripMenuItem, Me.ArialUnicodeMSToolStripMenuItem})
+        Me.UnicodeFontsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LathaToolStripMenuItem, Me.VijayaToolStripMenuItem})
         Me.UnicodeFontsToolStripMenuItem.Name = "UnicodeFontsToolStripMenuItem"
         Me.UnicodeFontsToolStripMenuItem.Size = New System.Drawing.Size(214, 22)
         Me.UnicodeFontsToolStripMenuItem.Text = "Unico&de Fonts"
@@ -389,12 +389,12 @@ Partial Public Class Editor
         Me.LathaToolStripMenuItem.Size = New System.Drawing.Size(107, 24)
         Me.LathaToolStripMenuItem.Text = "Latha"
         '
-        'ArialUnicodeMSToolStripMenuItem
+        'VijayaToolStripMenuItem
         '
-        Me.ArialUnicodeMSToolStripMenuItem.Font = New System.Drawing.Font("Vijaya", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ArialUnicodeMSToolStripMenuItem.Name = "ArialUnicodeMSToolStripMenuItem"
-        Me.ArialUnicodeMSToolStripMenuItem.Size = New System.Drawing.Size(107, 24)
-        Me.ArialUnicodeMSToolStripMenuItem.Text = "Vijaya"
+        Me.VijayaToolStripMenuItem.Font = New System.Drawing.Font("Vijaya", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.VijayaToolStripMenuItem.Name = "VijayaToolStripMenuItem"
+        Me.VijayaToolStripMenuItem.Size = New System.Drawing.Size(107, 24)
+        Me.VijayaToolStripMenuItem.Text = "Vijaya"
         '
         'SelectFromInstalledFontsToolStripMenuItem
         '

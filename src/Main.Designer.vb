@@ -36,8 +36,8 @@ Partial Class Main
         Me.btnOpenEditor = New System.Windows.Forms.Button()
         Me.btnOpenRTF = New System.Windows.Forms.Button()
         Me.btnPreferences = New System.Windows.Forms.Button()
-        Me.Button1 = New System.Windows.Forms.Button()
-        Me.Button2 = New System.Windows.Forms.Button()
+        Me.btnHelp = New System.Windows.Forms.Button()
+        Me.btnQuit = New System.Windows.Forms.Button()
         Me.picHeader = New System.Windows.Forms.PictureBox()
         CType(Me.picHeader, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -186,29 +186,29 @@ Partial Class Main
         Me.btnPreferences.Text = "Preferences"
         Me.btnPreferences.UseVisualStyleBackColor = True
         '
-        'Button1
+        'btnHelp
         '
-        Me.Button1.AutoSize = True
-        Me.Button1.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button1.ForeColor = System.Drawing.Color.Teal
-        Me.Button1.Location = New System.Drawing.Point(26, 263)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(490, 26)
-        Me.Button1.TabIndex = 14
-        Me.Button1.Text = "How To?"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnHelp.AutoSize = True
+        Me.btnHelp.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnHelp.ForeColor = System.Drawing.Color.Teal
+        Me.btnHelp.Location = New System.Drawing.Point(26, 263)
+        Me.btnHelp.Name = "btnHelp"
+        Me.btnHelp.Size = New System.Drawing.Size(490, 26)
+        Me.btnHelp.TabIndex = 14
+        Me.btnHelp.Text = "How To?"
+        Me.btnHelp.UseVisualStyleBackColor = True
         '
-        'Button2
+        'btnQuit
         '
-        Me.Button2.AutoSize = True
-        Me.Button2.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Button2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.Button2.Location = New System.Drawing.Point(26, 295)
-        Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(490, 26)
-        Me.Button2.TabIndex = 15
-        Me.Button2.Text = "Quit Application"
-        Me.Button2.UseVisualStyleBackColor = True
+        Me.btnQuit.AutoSize = True
+        Me.btnQuit.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnQuit.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.btnQuit.Location = New System.Drawing.Point(26, 295)
+        Me.btnQuit.Name = "btnQuit"
+        Me.btnQuit.Size = New System.Drawing.Size(490, 26)
+        Me.btnQuit.TabIndex = 15
+        Me.btnQuit.Text = "Quit Application"
+        Me.btnQuit.UseVisualStyleBackColor = True
         '
         'picHeader
         '
@@ -225,8 +225,8 @@ Partial Class Main
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(542, 333)
-        Me.Controls.Add(Me.Button2)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.btnQuit)
+        Me.Controls.Add(Me.btnHelp)
         Me.Controls.Add(Me.btnPreferences)
         Me.Controls.Add(Me.btnOpenRTF)
         Me.Controls.Add(Me.btnOpenEditor)
@@ -267,6 +267,6 @@ Partial Class Main
     Friend WithEvents btnOpenEditor As System.Windows.Forms.Button
     Friend WithEvents btnOpenRTF As System.Windows.Forms.Button
     Friend WithEvents btnPreferences As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
-    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents btnHelp As System.Windows.Forms.Button
+    Friend WithEvents btnQuit As System.Windows.Forms.Button
 End Class

@@ -59,7 +59,7 @@ Public Class Main
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHelp.Click
         ' Checking first stops Process.Start from throwing on a missing file; the file opens in
         ' whatever program is associated with .rtf.
         If IO.File.Exists(Application.StartupPath & "\HELP.rtf") = True Then
@@ -85,7 +85,7 @@ Public Class Main
         Process.Start("http://transliterator.example/feedback.html")
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub btnQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnQuit.Click
         ' This closes every open form, editors included, not just this one.
         ' Under Mono, Application.Exit closes this form first, and an editor's save questions then
         ' answer Cancel unseen; so the other forms are closed first, each with its own questions,

@@ -25,8 +25,8 @@ Partial Class Preferences
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Preferences))
         Me.lblTitle = New System.Windows.Forms.Label()
         Me.lblPatriot = New System.Windows.Forms.Label()
-        Me.btnOpenRTF = New System.Windows.Forms.Button()
-        Me.btnPreferences = New System.Windows.Forms.Button()
+        Me.btnCancel = New System.Windows.Forms.Button()
+        Me.btnSave = New System.Windows.Forms.Button()
         Me.picGear = New System.Windows.Forms.PictureBox()
         Me.lblMSH = New System.Windows.Forms.Label()
         Me.cbxHeadSelector = New System.Windows.Forms.ComboBox()
@@ -37,9 +37,9 @@ Partial Class Preferences
         Me.Separator1 = New System.Windows.Forms.Label()
         Me.FGC = New System.Windows.Forms.PictureBox()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.MaskedTextBox1 = New System.Windows.Forms.MaskedTextBox()
+        Me.txtMaxWidth = New System.Windows.Forms.MaskedTextBox()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.MaskedTextBox2 = New System.Windows.Forms.MaskedTextBox()
+        Me.txtMaxHeight = New System.Windows.Forms.MaskedTextBox()
         CType(Me.picGear, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.BGC, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.FGC, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -66,31 +66,31 @@ Partial Class Preferences
         Me.lblPatriot.TabIndex = 3
         Me.lblPatriot.Text = "Here, you can tune Zaltaren with your own flavour of preferences."
         '
-        'btnOpenRTF
+        'btnCancel
         '
-        Me.btnOpenRTF.Anchor = System.Windows.Forms.AnchorStyles.Bottom
-        Me.btnOpenRTF.AutoSize = True
-        Me.btnOpenRTF.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnOpenRTF.ForeColor = System.Drawing.Color.DarkRed
-        Me.btnOpenRTF.Location = New System.Drawing.Point(12, 237)
-        Me.btnOpenRTF.Name = "btnOpenRTF"
-        Me.btnOpenRTF.Size = New System.Drawing.Size(192, 26)
-        Me.btnOpenRTF.TabIndex = 12
-        Me.btnOpenRTF.Text = "Cancel"
-        Me.btnOpenRTF.UseVisualStyleBackColor = True
+        Me.btnCancel.Anchor = System.Windows.Forms.AnchorStyles.Bottom
+        Me.btnCancel.AutoSize = True
+        Me.btnCancel.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnCancel.ForeColor = System.Drawing.Color.DarkRed
+        Me.btnCancel.Location = New System.Drawing.Point(12, 237)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(192, 26)
+        Me.btnCancel.TabIndex = 12
+        Me.btnCancel.Text = "Cancel"
+        Me.btnCancel.UseVisualStyleBackColor = True
         '
-        'btnPreferences
+        'btnSave
         '
-        Me.btnPreferences.Anchor = System.Windows.Forms.AnchorStyles.Bottom
-        Me.btnPreferences.AutoSize = True
-        Me.btnPreferences.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnPreferences.ForeColor = System.Drawing.Color.Green
-        Me.btnPreferences.Location = New System.Drawing.Point(210, 237)
-        Me.btnPreferences.Name = "btnPreferences"
-        Me.btnPreferences.Size = New System.Drawing.Size(192, 26)
-        Me.btnPreferences.TabIndex = 13
-        Me.btnPreferences.Text = "Save"
-        Me.btnPreferences.UseVisualStyleBackColor = True
+        Me.btnSave.Anchor = System.Windows.Forms.AnchorStyles.Bottom
+        Me.btnSave.AutoSize = True
+        Me.btnSave.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSave.ForeColor = System.Drawing.Color.Green
+        Me.btnSave.Location = New System.Drawing.Point(210, 237)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(192, 26)
+        Me.btnSave.TabIndex = 13
+        Me.btnSave.Text = "Save"
+        Me.btnSave.UseVisualStyleBackColor = True
         '
         'picGear
         '
@@ -187,15 +187,15 @@ Partial Class Preferences
         Me.Label2.TabIndex = 25
         Me.Label2.Text = "Image Resize Maximum:"
         '
-        'MaskedTextBox1
+        'txtMaxWidth
         '
-        Me.MaskedTextBox1.Location = New System.Drawing.Point(183, 201)
-        Me.MaskedTextBox1.Mask = "00000"
-        Me.MaskedTextBox1.Name = "MaskedTextBox1"
-        Me.MaskedTextBox1.PromptChar = Global.Microsoft.VisualBasic.ChrW(45)
-        Me.MaskedTextBox1.Size = New System.Drawing.Size(50, 23)
-        Me.MaskedTextBox1.TabIndex = 26
-        Me.MaskedTextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.txtMaxWidth.Location = New System.Drawing.Point(183, 201)
+        Me.txtMaxWidth.Mask = "00000"
+        Me.txtMaxWidth.Name = "txtMaxWidth"
+        Me.txtMaxWidth.PromptChar = Global.Microsoft.VisualBasic.ChrW(45)
+        Me.txtMaxWidth.Size = New System.Drawing.Size(50, 23)
+        Me.txtMaxWidth.TabIndex = 26
+        Me.txtMaxWidth.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'Label3
         '
@@ -206,23 +206,23 @@ Partial Class Preferences
         Me.Label3.TabIndex = 27
         Me.Label3.Text = "x"
         '
-        'MaskedTextBox2
+        'txtMaxHeight
         '
-        Me.MaskedTextBox2.Location = New System.Drawing.Point(259, 201)
-        Me.MaskedTextBox2.Mask = "00000"
-        Me.MaskedTextBox2.Name = "MaskedTextBox2"
-        Me.MaskedTextBox2.PromptChar = Global.Microsoft.VisualBasic.ChrW(45)
-        Me.MaskedTextBox2.Size = New System.Drawing.Size(50, 23)
-        Me.MaskedTextBox2.TabIndex = 28
-        Me.MaskedTextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.txtMaxHeight.Location = New System.Drawing.Point(259, 201)
+        Me.txtMaxHeight.Mask = "00000"
+        Me.txtMaxHeight.Name = "txtMaxHeight"
+        Me.txtMaxHeight.PromptChar = Global.Microsoft.VisualBasic.ChrW(45)
+        Me.txtMaxHeight.Size = New System.Drawing.Size(50, 23)
+        Me.txtMaxHeight.TabIndex = 28
+        Me.txtMaxHeight.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'Preferences
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(414, 275)
-        Me.Controls.Add(Me.MaskedTextBox2)
+        Me.Controls.Add(Me.txtMaxHeight)
         Me.Controls.Add(Me.Label3)
-        Me.Controls.Add(Me.MaskedTextBox1)
+        Me.Controls.Add(Me.txtMaxWidth)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.FGC)
         Me.Controls.Add(Me.Separator1)
@@ -233,8 +233,8 @@ Partial Class Preferences
         Me.Controls.Add(Me.cbxHeadSelector)
         Me.Controls.Add(Me.lblMSH)
         Me.Controls.Add(Me.picGear)
-        Me.Controls.Add(Me.btnPreferences)
-        Me.Controls.Add(Me.btnOpenRTF)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.lblPatriot)
         Me.Controls.Add(Me.lblTitle)
         Me.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -255,8 +255,8 @@ Partial Class Preferences
     End Sub
     Friend WithEvents lblTitle As System.Windows.Forms.Label
     Friend WithEvents lblPatriot As System.Windows.Forms.Label
-    Friend WithEvents btnOpenRTF As System.Windows.Forms.Button
-    Friend WithEvents btnPreferences As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents picGear As System.Windows.Forms.PictureBox
     Friend WithEvents lblMSH As System.Windows.Forms.Label
     Friend WithEvents cbxHeadSelector As System.Windows.Forms.ComboBox
@@ -267,7 +267,7 @@ Partial Class Preferences
     Friend WithEvents Separator1 As System.Windows.Forms.Label
     Friend WithEvents FGC As System.Windows.Forms.PictureBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents MaskedTextBox1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtMaxWidth As System.Windows.Forms.MaskedTextBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents MaskedTextBox2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtMaxHeight As System.Windows.Forms.MaskedTextBox
 End Class

@@ -39,8 +39,8 @@ Public Class Preferences
         BGC.BackColor = My.Settings.BGColor
         FGC.BackColor = My.Settings.FGColor
 
-        MaskedTextBox1.Text = My.Settings.ImageResizeMax.X
-        MaskedTextBox2.Text = My.Settings.ImageResizeMax.Y
+        txtMaxWidth.Text = My.Settings.ImageResizeMax.X
+        txtMaxHeight.Text = My.Settings.ImageResizeMax.Y
     End Sub
 
     ''' <summary>
@@ -70,14 +70,14 @@ Public Class Preferences
         End If
     End Sub
 
-    Private Sub btnOpenRTF_Click(sender As Object, e As EventArgs) Handles btnOpenRTF.Click
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
         Dim res As DialogResult = MessageBox.Show("Are you sure want to cancel?" & vbNewLine & vbNewLine & "(The changes will be discarded)", "Zaltaren™ - Preferences", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
         If res = DialogResult.Yes Then
             Me.Close()
         End If
     End Sub
 
-    Private Sub btnPreferences_Click(sender As Object, e As EventArgs) Handles btnPreferences.Click
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         If cbxHeadSelector.SelectedIndex = cbxHeadSelector.Items.IndexOf("English version") Then
             My.Settings.HeaderType = "English"
         ElseIf cbxHeadSelector.SelectedIndex = cbxHeadSelector.Items.IndexOf("Tamil version") Then
@@ -108,8 +108,8 @@ Public Class Preferences
         My.Settings.FGColor = FGC.BackColor
 
         ' Image Size: with a box left empty, the previously saved size is kept.
-        If MaskedTextBox1.Text <> "" And MaskedTextBox2.Text <> "" Then
-            My.Settings.ImageResizeMax = New Point(MaskedTextBox1.Text, MaskedTextBox2.Text)
+        If txtMaxWidth.Text <> "" And txtMaxHeight.Text <> "" Then
+            My.Settings.ImageResizeMax = New Point(txtMaxWidth.Text, txtMaxHeight.Text)
         End If
 
         ' Reload re-reads the values just saved.

@@ -22,10 +22,10 @@ Public Class MainTests
             preferences.Show(main)
             preferences.cbxHeadSelector.SelectedIndex = 1
             preferences.BGC.BackColor = Color.Yellow
-            preferences.MaskedTextBox1.Text = "800"
-            preferences.MaskedTextBox2.Text = "600"
+            preferences.txtMaxWidth.Text = "800"
+            preferences.txtMaxHeight.Text = "600"
             main.picHeader.Image = Nothing
-            preferences.btnPreferences.PerformClick()
+            preferences.btnSave.PerformClick()
         End Using
         Zaltaren.My.Settings.Reload()
         Assert.Equal("Tamil", Zaltaren.My.Settings.HeaderType)
@@ -35,8 +35,8 @@ Public Class MainTests
         ' A size box left empty keeps the saved size.
         Using preferences As New Zaltaren.Preferences
             preferences.Show(main)
-            preferences.MaskedTextBox1.Text = ""
-            preferences.btnPreferences.PerformClick()
+            preferences.txtMaxWidth.Text = ""
+            preferences.btnSave.PerformClick()
         End Using
         Assert.Equal(New Point(800, 600), Zaltaren.My.Settings.ImageResizeMax)
         main.Close()
@@ -75,7 +75,7 @@ Public Class MainTests
                                             If form.Modal Then form.DialogResult = DialogResult.No : askedWhileMainStood = main.Visible
                                         Next
                                     End Sub
-            main.Button2.PerformClick()
+            main.btnQuit.PerformClick()
         End Using
         Assert.True(askedWhileMainStood)
         Assert.Equal("kept and saved", TextOf(path))
