@@ -513,25 +513,25 @@ Partial Public Class Editor
     End Sub
 
     Private Sub ImageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImageToolStripMenuItem.Click
-        Dim openDocumentDialog As New OpenFileDialog()
-        openDocumentDialog.Title = "Insert an image..."
-        openDocumentDialog.Filter = "JPEG Images|*.jpg;*.jpeg|PNG Images|*.png|GIF Images|*.gif|TIF Images|*.tif;*.tiff|BMP Images|*.bmp|All files|*.*"
-        openDocumentDialog.SupportMultiDottedExtensions = True
-        openDocumentDialog.Multiselect = True
+        Dim openImageDialog As New OpenFileDialog()
+        openImageDialog.Title = "Insert an image..."
+        openImageDialog.Filter = "JPEG Images|*.jpg;*.jpeg|PNG Images|*.png|GIF Images|*.gif|TIF Images|*.tif;*.tiff|BMP Images|*.bmp|All files|*.*"
+        openImageDialog.SupportMultiDottedExtensions = True
+        openImageDialog.Multiselect = True
 
         ' The clipboard is captured before the dialog opens. Each image is inserted by putting it
         ' on the clipboard and pasting, so the user's clipboard contents are put back after every
         ' paste.
         Dim clipboardData As IDataObject = Clipboard.GetDataObject
 
-        Dim result As DialogResult = openDocumentDialog.ShowDialog
+        Dim result As DialogResult = openImageDialog.ShowDialog
 
         If result = Windows.Forms.DialogResult.OK Then
-            Dim Images As String() = openDocumentDialog.FileNames
+            Dim imageFiles As String() = openImageDialog.FileNames
 
-            For Each Image In Images
-                Dim imageToInsert As System.Drawing.Image = System.Drawing.Image.FromFile(Image)
-                Dim imageFileinfo As New IO.FileInfo(Image)
+            For Each imageFile In imageFiles
+                Dim imageToInsert As Image = Image.FromFile(imageFile)
+                Dim imageFileinfo As New IO.FileInfo(imageFile)
 
                 ' The image is offered for resizing when either side is over 1000 px. A 1200×800
                 ' image prompts, while a 1000×1000 one does not.
@@ -647,20 +647,20 @@ Partial Public Class Editor
         End If
     End Sub
 
-    Private checkPrint As Integer
+    Private printOffset As Integer
 
     Private Sub PrintDocument1_BeginPrint(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
         ' The offset is reset at the start of every print job. A preview and a later print each
         ' run BeginPrint, so both start from character 0.
-        checkPrint = 0
+        printOffset = 0
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' The returned value is used as the offset to print from on the next page. Pages keep
         ' coming until that offset reaches TextLength.
-        checkPrint = selectedRTB.Print(checkPrint, selectedRTB.TextLength, e)
+        printOffset = selectedRTB.Print(printOffset, selectedRTB.TextLength, e)
 
-        If checkPrint < selectedRTB.TextLength Then
+        If printOffset < selectedRTB.TextLength Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False

@@ -411,13 +411,13 @@ Partial Public Class Editor
                      SendKeys.Send(ChrW(&HB9A) & ChrW(&HBCD))
                   Else
                      Dim intCursorLocation As Integer = selectedRTB.SelectionStart
-                     Dim beforePrevious2char As Char = selectedRTB.Text.Chars(intCursorLocation - 2)
+                     Dim Previouschar2 As Char = selectedRTB.Text.Chars(intCursorLocation - 2)
                      Dim Previouschar As Char = selectedRTB.Text.Chars(intCursorLocation - 1)
-                     Dim beforePrevious4char As Char
+                     Dim Previouschar4 As Char
                      If intCursorLocation > 3 Then
-                        beforePrevious4char = selectedRTB.Text.Chars(intCursorLocation - 4)
+                        Previouschar4 = selectedRTB.Text.Chars(intCursorLocation - 4)
                      End If
-                     If beforePrevious2char = ChrW(&HB9A) Then
+                     If Previouschar2 = ChrW(&HB9A) Then
                         If Previouschar = ChrW(&HBCD) Then
                            SendKeys.Send("{BACKSPACE}")
                            SendKeys.Send("{BACKSPACE}")
@@ -425,18 +425,18 @@ Partial Public Class Editor
                         Else
                            SendKeys.Send(ChrW(&HBB9) & ChrW(&HBCD))
                         End If
-                     ElseIf beforePrevious2char = ChrW(&HB9F) And beforePrevious4char <> ChrW(&HBA9) Then
+                     ElseIf Previouschar2 = ChrW(&HB9F) And Previouschar4 <> ChrW(&HBA9) Then
                         SendKeys.Send("{BACKSPACE}")
                         SendKeys.Send("{BACKSPACE}")
                         SendKeys.Send(ChrW(&HBA4) & ChrW(&HBCD))
 
-                     ElseIf beforePrevious2char = ChrW(&HB9F) And beforePrevious4char = ChrW(&HBA9) Then
+                     ElseIf Previouschar2 = ChrW(&HB9F) And Previouschar4 = ChrW(&HBA9) Then
                         SendKeys.Send("{BACKSPACE}")
                         SendKeys.Send("{BACKSPACE}")
                         SendKeys.Send("{BACKSPACE}")
                         SendKeys.Send("{BACKSPACE}")
                         SendKeys.Send(ChrW(&HBA8) & ChrW(&HBCD) & ChrW(&HBA4) & ChrW(&HBCD))
-                     ElseIf beforePrevious2char <> ChrW(&HBAA) And beforePrevious2char <> ChrW(&HB95) Then
+                     ElseIf Previouschar2 <> ChrW(&HBAA) And Previouschar2 <> ChrW(&HB95) Then
                         SendKeys.Send(ChrW(&HBB9) & ChrW(&HBCD))
                      End If
                   End If
@@ -550,13 +550,13 @@ Partial Public Class Editor
             If MeiNa = True Then
                MeiNa = False
                Dim intCursorLocation As Integer = selectedRTB.SelectionStart
-               ' The caret may have moved since N, so near the start of the text Previouschar
+               ' The caret may have moved since N, so near the start of the text Previouschar2
                ' stays at the default Char instead of indexing out of range.
-               Dim Previouschar As Char
+               Dim Previouschar2 As Char
                If intCursorLocation > 1 Then
-                  Previouschar = selectedRTB.Text.Chars(intCursorLocation - 2)
+                  Previouschar2 = selectedRTB.Text.Chars(intCursorLocation - 2)
                End If
-               If Previouschar = ChrW(&HBA9) Or Previouschar = ChrW(&HBA3) Then
+               If Previouschar2 = ChrW(&HBA9) Or Previouschar2 = ChrW(&HBA3) Then
                   SendKeys.Send("{BACKSPACE}")
                   SendKeys.Send("{BACKSPACE}")
                   SendKeys.Send(ChrW(&HB9E) & ChrW(&HBCD))
@@ -576,9 +576,9 @@ Partial Public Class Editor
                Dim intCursorLocation As Integer = selectedRTB.SelectionStart
                ' This guard keeps Chars(caret - 2) in range when the caret is near the start.
                If intCursorLocation > 1 Then
-                  Dim Previouschar As Char = selectedRTB.Text.Chars(intCursorLocation - 2)
+                  Dim Previouschar2 As Char = selectedRTB.Text.Chars(intCursorLocation - 2)
                   MeiNa = False
-                  If Previouschar = ChrW(&HBA9) Or Previouschar = ChrW(&HBA3) Then
+                  If Previouschar2 = ChrW(&HBA9) Or Previouschar2 = ChrW(&HBA3) Then
                      SendKeys.Send("{BACKSPACE}")
                      SendKeys.Send("{BACKSPACE}")
                      SendKeys.Send(ChrW(&HB99) & ChrW(&HBCD) & ChrW(&HB95) & ChrW(&HBCD))

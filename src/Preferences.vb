@@ -47,25 +47,25 @@ Public Class Preferences
     ''' The chosen colour is only stored when Save is pressed.
     ''' </summary>
     Private Sub BGC_Click(sender As Object, e As EventArgs) Handles BGC.Click
-        Dim result As New ColorDialog
-        result.AllowFullOpen = True
-        result.SolidColorOnly = False
+        Dim colorInput As New ColorDialog
+        colorInput.AllowFullOpen = True
+        colorInput.SolidColorOnly = False
 
-        Dim done As DialogResult = result.ShowDialog(Me)
-        If done = Windows.Forms.DialogResult.OK Then
-            Dim output As Color = result.Color
+        Dim result As DialogResult = colorInput.ShowDialog(Me)
+        If result = Windows.Forms.DialogResult.OK Then
+            Dim output As Color = colorInput.Color
             BGC.BackColor = output
         End If
     End Sub
 
     Private Sub FGC_Click(sender As Object, e As EventArgs) Handles FGC.Click
-        Dim result As New ColorDialog
-        result.AllowFullOpen = True
-        result.SolidColorOnly = False
+        Dim colorInput As New ColorDialog
+        colorInput.AllowFullOpen = True
+        colorInput.SolidColorOnly = False
 
-        Dim done As DialogResult = result.ShowDialog(Me)
-        If done = Windows.Forms.DialogResult.OK Then
-            Dim output As Color = result.Color
+        Dim result As DialogResult = colorInput.ShowDialog(Me)
+        If result = Windows.Forms.DialogResult.OK Then
+            Dim output As Color = colorInput.Color
             FGC.BackColor = output
         End If
     End Sub
