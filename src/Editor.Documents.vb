@@ -444,7 +444,7 @@ Partial Public Class Editor
 
                 'If its untitled new document
                 If tab.Tag = "NewDoc" Then
-                    If tab.Tag = "NewDoc" And tabRTB.Tag = "Changed" Then
+                    If tabRTB.Tag = "Changed" Then
                         Dim result As DialogResult
                         result = MessageBox.Show("Are you sure want to save the document '" & tab.Text & "'? Any unsaved changes will be discarded if you don't do.", "Changes detected!", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
 
@@ -541,9 +541,8 @@ Partial Public Class Editor
                     If resizeChoice = Windows.Forms.DialogResult.Yes Then
                         Dim result2 As DialogResult = InputImgPercent.ShowMe(Me, imageToInsert)
                         If result2 = Windows.Forms.DialogResult.OK Then
-                            Dim newImage As System.Drawing.Image = InputImgPercent.AdjustedImage
                             Clipboard.Clear()
-                            Clipboard.SetImage(newImage)
+                            Clipboard.SetImage(InputImgPercent.AdjustedImage)
                             selectedRTB.Paste()
                             Clipboard.Clear()
                             If clipboardData IsNot Nothing Then
@@ -577,11 +576,9 @@ Partial Public Class Editor
         Dim colorInput As New ColorDialog
         colorInput.AnyColor = True
         Dim colorInputResult As DialogResult = colorInput.ShowDialog()
-        ' The colour is read before the result is checked, but it is applied only on OK.
-        Dim selectedColor As Color = colorInput.Color
 
         If colorInputResult = Windows.Forms.DialogResult.OK Then
-            selectedRTB.SelectionColor = selectedColor
+            selectedRTB.SelectionColor = colorInput.Color
         End If
     End Sub
 

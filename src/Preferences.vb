@@ -53,8 +53,7 @@ Public Class Preferences
 
         Dim result As DialogResult = colorInput.ShowDialog(Me)
         If result = Windows.Forms.DialogResult.OK Then
-            Dim output As Color = colorInput.Color
-            BGC.BackColor = output
+            BGC.BackColor = colorInput.Color
         End If
     End Sub
 
@@ -65,8 +64,7 @@ Public Class Preferences
 
         Dim result As DialogResult = colorInput.ShowDialog(Me)
         If result = Windows.Forms.DialogResult.OK Then
-            Dim output As Color = colorInput.Color
-            FGC.BackColor = output
+            FGC.BackColor = colorInput.Color
         End If
     End Sub
 
