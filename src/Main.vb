@@ -31,17 +31,17 @@ Public Class Main
 
     Private Sub btnOpenRTF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenRTF.Click
         ' Open a file dialog
-        Dim OpenFile As New OpenFileDialog
-        OpenFile.Title = "Open RTF document..."
-        OpenFile.Filter = "Rich Text Document|*.rtf"
-        OpenFile.Multiselect = True
+        Dim openDocumentDialog As New OpenFileDialog
+        openDocumentDialog.Title = "Open RTF document..."
+        openDocumentDialog.Filter = "Rich Text Document|*.rtf"
+        openDocumentDialog.Multiselect = True
 
-        Dim Result As DialogResult = OpenFile.ShowDialog
+        Dim Result As DialogResult = openDocumentDialog.ShowDialog
 
         ' Cancelling the dialog opens no editor.
         If Result = Windows.Forms.DialogResult.OK Then
 
-            Dim Filenames() As String = OpenFile.FileNames
+            Dim Filenames() As String = openDocumentDialog.FileNames
 
             ' Load the editor form
             Dim Editor As New Editor
@@ -51,8 +51,8 @@ Public Class Main
 
             ' Files load in the order the dialog returns them, and the editor is shown only after
             ' all of them have loaded.
-            For Each Element As String In Filenames
-                Editor.LoadDocument(Element)
+            For Each Filename As String In Filenames
+                Editor.LoadDocument(Filename)
             Next
 
             Editor.Show()
